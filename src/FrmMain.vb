@@ -114,6 +114,7 @@ Public Class FrmMain
             ' there to read its code.
             Dim ResponseErr As HttpWebResponse = DirectCast(Excpt.Response, HttpWebResponse)
             ErrorText = ResponseErr.StatusCode & ": " & ResponseErr.StatusDescription
+            ResponseErr.Close()
         Else
             ErrorText = Excpt.Message
         End If

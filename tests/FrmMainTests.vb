@@ -91,6 +91,8 @@ Public Class FrmMainTests
             Assert.Equal(6, Server.ContentLength)
 
             Frm.ChkRequestMessageBody.Checked = False
+            'A PUT without a length gets 411 from the listener itself, racing the recorded request.
+            Frm.CbMethod.Text = "GET"
             Assert.False(Frm.CbRequestContentType.Enabled Or Frm.CbRequestCharset.Enabled Or Frm.TxtRequestBody.Enabled)
             Send(Frm)
             Assert.Null(Server.ContentType)
