@@ -51,8 +51,7 @@ Public Class FrmMain
             Dim Stream As Stream
             If CbRequestCharset.Text.Length > 0 Then
                 ReqMsgEncoding = Encoding.GetEncoding(CbRequestCharset.Text)
-                Dim mtmp As Byte() = InternalEncoding.GetBytes(TxtRequestBody.Text)
-                Msg = Encoding.Convert(InternalEncoding, ReqMsgEncoding, mtmp)
+                Msg = Encoding.Convert(InternalEncoding, ReqMsgEncoding, InternalEncoding.GetBytes(TxtRequestBody.Text))
             Else
                 Msg = InternalEncoding.GetBytes(TxtRequestBody.Text)
             End If
